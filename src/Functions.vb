@@ -1255,4 +1255,199 @@ Partial Module Functions
 
     End Function
 
+    ''' <summary>
+    ''' Paths and settings read from bats.xml when frmMain loads, shared by frmMain, frmSettings and
+    ''' the functions below. strAppPath and strCricket07 end with a backslash.
+    ''' </summary>
+    Public strAppPath As String
+    Public strCricket07 As String
+    Public strImpBig As String
+    Public blnPreview As Boolean
+    Public blnshowovers As Boolean
+
+    ' Stored abilities are 6-bit values, 0 to 63; the sliders show them as 0 to 100.
+    Public Function scaleup(ByVal raw As Double) As Integer
+        Return Min(100, CInt(Round(raw * 100 / 63)))
+    End Function
+
+    Public Function scaledown(ByVal shown As Double) As Integer
+        Return CInt(Round(shown * 63 / 100))
+    End Function
+
+    Public Function Dec2Bin(ByVal value As Integer) As String
+        Return Convert.ToString(value, 2)
+    End Function
+
+    Public Function Bin2Dec(ByVal bits As String) As Integer
+        Return Convert.ToInt32(bits, 2)
+    End Function
+
+    Public Function TrimPlayerName(ByVal name As String) As String
+        Return name.TrimEnd(ControlChars.NullChar)
+    End Function
+
+    ' Selects the first row that commentarynamestosave_module maps to the stored code, or none.
+    Public Sub commentarynames_module(ByVal code As UShort)
+        Dim i As Integer
+        For i = 0 To frmMain.cbocommentary.Items.Count - 1
+            frmMain.cbocommentary.SelectedIndex = i
+            If commentarynamestosave_module() = code Then Exit Sub
+        Next
+        frmMain.cbocommentary.SelectedIndex = -1
+    End Sub
+
+    ' Names the deliveries of a stored bowling type (0 Leg Spin ... 9 Right Fast) beside the
+    ' eight delivery checkboxes, which are the bits of byte +352 from bit 0 up.
+    Public Sub bowlingabilitiestoshow_module(ByVal bowltype As Integer)
+        Dim names() As String
+        Select Case bowltype
+            Case 0, 1
+                names = New String() {"Leg Break", "Googly", "Flipper", "Top Spinner", "Slider", "Quicker Ball", "Flighted Ball", "Drifter"}
+            Case 2, 3
+                names = New String() {"Off Break", "Arm Ball", "Doosra", "Top Spinner", "Floater", "Quicker Ball", "Flighted Ball", "Carrom Ball"}
+            Case 4 To 9
+                names = New String() {"Inswinger", "Outswinger", "Leg Cutter", "Off Cutter", "Bouncer", "Yorker", "Slower Ball", "Beamer"}
+            Case Else
+                names = New String() {"", "", "", "", "", "", "", ""}
+        End Select
+        With frmMain
+            .lblbowldelivery1.Text = names(0)
+            .lblbowldelivery2.Text = names(1)
+            .lblbowldelivery3.Text = names(2)
+            .lblbowldelivery4.Text = names(3)
+            .lblbowldelivery5.Text = names(4)
+            .lblbowldelivery6.Text = names(5)
+            .lblbowldelivery7.Text = names(6)
+            .lblbowldelivery8.Text = names(7)
+        End With
+    End Sub
+
+    ' The generic faces are blocks of face numbers from 41000: 31 white, 24 asian, 16 dark.
+    Public Sub getwhiteface(ByVal n As Integer)
+        frmMain.updFace.Value = 41000 + n
+    End Sub
+
+    Public Sub getasianface(ByVal n As Integer)
+        frmMain.updFace.Value = 41031 + n
+    End Sub
+
+    Public Sub getdarkface(ByVal n As Integer)
+        frmMain.updFace.Value = 41055 + n
+    End Sub
+
+    ' Deletes the files the face and bat previews leave in the exe's folder.
+    Public Sub RemoveTemporaryFiles(ByVal faces As Boolean, ByVal bats As Boolean)
+        Dim f As String
+        If faces Then
+            For Each f In New String() {"face.png", "face.dds", "face.big"}
+                If IO.File.Exists(strAppPath & f) Then IO.File.Delete(strAppPath & f)
+            Next
+        End If
+        If bats Then
+            For Each f In New String() {"bat.png", "bat.dds"}
+                If IO.File.Exists(strAppPath & f) Then IO.File.Delete(strAppPath & f)
+            Next
+        End If
+    End Sub
+
+    ' Takes the face .big out of data\data.gob when it is not loose in the game folder, then its
+    ' DDS picture out of the .big, both with impbig. Returns the DDS path, or "".
+    Public Function BIGtoDDS(ByVal faceFile As String) As String
+        Dim bigFile As String = strCricket07 & faceFile
+        Dim ddsFile As String = strAppPath & "face.dds"
+        Dim entry As String = ""
+        If Not IO.File.Exists(bigFile) Then
+            bigFile = strAppPath & "face.big"
+            Shell("""" & strImpBig & """ /e """ & strCricket07 & "data\data.gob"" """ & faceFile & """ """ & bigFile & """", AppWinStyle.MinimizedNoFocus, True)
+            If Not IO.File.Exists(bigFile) Then Return ""
+        End If
+        ' A BIG archive lists its entries from byte 16: big-endian offset and size, then the
+        ' NUL-terminated name; the entry count is big-endian at byte 8.
+        Dim br As New IO.BinaryReader(IO.File.OpenRead(bigFile), Text.Encoding.ASCII)
+        br.BaseStream.Seek(8, IO.SeekOrigin.Begin)
+        Dim count As Integer = br.ReadByte() * 16777216 + br.ReadByte() * 65536 + br.ReadByte() * 256 + br.ReadByte()
+        br.BaseStream.Seek(16, IO.SeekOrigin.Begin)
+        Dim i As Integer
+        For i = 1 To count
+            br.ReadBytes(8)
+            Dim name As String = ""
+            Dim c As Char = br.ReadChar()
+            While c <> ControlChars.NullChar
+                name &= c
+                c = br.ReadChar()
+            End While
+            If name.ToLower.EndsWith(".dds") Then entry = name : Exit For
+        Next
+        br.Close()
+        If entry = "" Then Return ""
+        Shell("""" & strImpBig & """ /e """ & bigFile & """ """ & entry & """ """ & ddsFile & """", AppWinStyle.MinimizedNoFocus, True)
+        If IO.File.Exists(ddsFile) Then Return ddsFile
+        Return ""
+    End Function
+
+    ' Writes the first picture of the bat's .fsh (DXT1, DXT3 or 32-bit ARGB) as bat.dds in the
+    ' exe's folder and returns its path, or "".
+    Public Function FSHtoDDS(ByVal fshFile As String) As String
+        Dim ddsFile As String = strAppPath & "bat.dds"
+        If Not IO.File.Exists(strCricket07 & fshFile) Then Return ""
+        Dim fsh() As Byte = IO.File.ReadAllBytes(strCricket07 & fshFile)
+        If fsh.Length < 40 OrElse Text.Encoding.ASCII.GetString(fsh, 0, 4) <> "SHPI" Then Return ""
+        ' The first directory entry (4-byte name, 4-byte offset) follows the 16-byte header; the
+        ' picture's own 16-byte header holds its format code, width and height.
+        Dim pos As Integer = BitConverter.ToInt32(fsh, 20)
+        Dim width As Integer = BitConverter.ToUInt16(fsh, pos + 4)
+        Dim height As Integer = BitConverter.ToUInt16(fsh, pos + 6)
+        Dim fourcc As String = ""
+        Dim size As Integer
+        Select Case fsh(pos)
+            Case &H60
+                fourcc = "DXT1" : size = Max(1, (width + 3) \ 4) * Max(1, (height + 3) \ 4) * 8
+            Case &H61
+                fourcc = "DXT3" : size = Max(1, (width + 3) \ 4) * Max(1, (height + 3) \ 4) * 16
+            Case &H7D
+                size = width * height * 4
+            Case Else
+                Return ""
+        End Select
+        If pos + 16 + size > fsh.Length Then Return ""
+        Dim bw As New IO.BinaryWriter(IO.File.Create(ddsFile), Text.Encoding.ASCII)
+        bw.Write("DDS ".ToCharArray)
+        bw.Write(124)
+        bw.Write(IIf(fourcc = "", &H100F, &H81007))
+        bw.Write(height)
+        bw.Write(width)
+        bw.Write(IIf(fourcc = "", width * 4, size))
+        bw.Write(New Byte(55) {})
+        bw.Write(32)
+        If fourcc = "" Then
+            bw.Write(&H41)
+            bw.Write(0)
+            bw.Write(32)
+            bw.Write(&HFF0000)
+            bw.Write(&HFF00)
+            bw.Write(&HFF)
+            bw.Write(&HFF000000)
+        Else
+            bw.Write(&H4)
+            bw.Write(fourcc.ToCharArray)
+            bw.Write(New Byte(19) {})
+        End If
+        bw.Write(&H1000)
+        bw.Write(New Byte(15) {})
+        bw.Write(fsh, pos + 16, size)
+        bw.Close()
+        Return ddsFile
+    End Function
+
+    Public Enum FREE_IMAGE_FORMAT
+        FIF_BMP = 0
+        FIF_PNG = 13
+        FIF_DDS = 24
+    End Enum
+
+    ' The FreeImage library; the app config maps the name to the system's libfreeimage.
+    Public Declare Function FreeImage_Load Lib "FreeImage" (ByVal fif As FREE_IMAGE_FORMAT, ByVal filename As String, ByVal flags As Integer) As IntPtr
+    Public Declare Function FreeImage_Save Lib "FreeImage" (ByVal fif As FREE_IMAGE_FORMAT, ByVal dib As IntPtr, ByVal filename As String, ByVal flags As Integer) As Integer
+    Public Declare Sub FreeImage_Unload Lib "FreeImage" (ByVal dib As IntPtr)
+
 End Module

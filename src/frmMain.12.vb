@@ -373,7 +373,7 @@ Partial Public Class frmMain
                 Dim filein As String
                 Dim fileout As String
                 'convert type to png
-                Dim binfo As Integer
+                Dim binfo As IntPtr
                 ' Any previous face file is cleared before the new one is converted.
                 RemoveTemporaryFiles(True, False)
                 filein = BIGtoDDS(strFace)
@@ -675,7 +675,7 @@ Partial Public Class frmMain
         '/* converts FSH to DDS in project directory */
         '/* converts using FreeImage to PNG then to PictureBox */
         Dim strpath As String
-        Dim binfo As Integer
+        Dim binfo As IntPtr
         strpath = System.Windows.Forms.Application.StartupPath
         Dim aProcessToStart As String
         aProcessToStart = strpath & "\fshconv.exe"
