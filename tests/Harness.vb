@@ -162,6 +162,12 @@ Module Harness
         Return If(type, owner.GetType()).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(owner)
     End Function
 
+    ' Brings a tab to the front, as a click on it does, so its buttons can be pressed.
+    Sub ShowTab(ByVal page As TabPage)
+        CType(page.Parent, TabControl).SelectedTab = page
+        Pump(50)
+    End Sub
+
     ' Raises a key press on a control as the keyboard would.
     Sub Key(ByVal c As Control, ByVal k As Keys)
         Dim e As New KeyEventArgs(k)
@@ -190,6 +196,16 @@ Module Harness
             Exit For
         Next
     End Sub
+
+    ' The 360 bytes of a player record as the roster file holds them now.
+    Function Record(ByVal index As Integer, Optional ByVal roster As String = "sample.ros") As Byte()
+        Dim b(359) As Byte
+        Using fs As New FileStream(Game & roster, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            fs.Seek(If(roster.EndsWith(".cdf"), &H4, &H2DF04) + index * 360, SeekOrigin.Begin)
+            fs.Read(b, 0, 360)
+        End Using
+        Return b
+    End Function
 
     Sub Check(ByVal ok As Boolean, ByVal what As String)
         If Not ok Then Throw New Exception(what)
