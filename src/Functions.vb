@@ -1446,8 +1446,17 @@ Partial Module Functions
     End Enum
 
     ' The FreeImage library; the app config maps the name to the system's libfreeimage.
-    Public Declare Function FreeImage_Load Lib "FreeImage" (ByVal fif As FREE_IMAGE_FORMAT, ByVal filename As String, ByVal flags As Integer) As IntPtr
-    Public Declare Function FreeImage_Save Lib "FreeImage" (ByVal fif As FREE_IMAGE_FORMAT, ByVal dib As IntPtr, ByVal filename As String, ByVal flags As Integer) As Integer
+    Private Declare Function FreeImageLoad Lib "FreeImage" Alias "FreeImage_Load" (ByVal fif As FREE_IMAGE_FORMAT, ByVal filename As String, ByVal flags As Integer) As IntPtr
+    Private Declare Function FreeImageSave Lib "FreeImage" Alias "FreeImage_Save" (ByVal fif As FREE_IMAGE_FORMAT, ByVal dib As IntPtr, ByVal filename As String, ByVal flags As Integer) As Integer
     Public Declare Sub FreeImage_Unload Lib "FreeImage" (ByVal dib As IntPtr)
+
+    ' FreeImage opens the files itself, so the paths get the separator that every system reads.
+    Public Function FreeImage_Load(ByVal fif As FREE_IMAGE_FORMAT, ByVal filename As String, ByVal flags As Integer) As IntPtr
+        Return FreeImageLoad(fif, filename.Replace("\", "/"), flags)
+    End Function
+
+    Public Function FreeImage_Save(ByVal fif As FREE_IMAGE_FORMAT, ByVal dib As IntPtr, ByVal filename As String, ByVal flags As Integer) As Integer
+        Return FreeImageSave(fif, dib, filename.Replace("\", "/"), flags)
+    End Function
 
 End Module

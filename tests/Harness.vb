@@ -75,18 +75,20 @@ Module Harness
     End Sub
 
     ' Writes the settings that a first run leaves in bats.xml next to the exe.
-    Sub Configure(ByVal c07 As String, ByVal preview As Boolean)
+    Sub Configure(ByVal c07 As String, ByVal preview As Boolean, Optional ByVal overs As Boolean = True)
         Dim doc As New XmlDocument
         doc.Load(ExeDir & "bats.xml")
         doc.SelectSingleNode("/PlayerEditor/Settings/C07Path").InnerText = c07
         doc.SelectSingleNode("/PlayerEditor/Settings/ImpBigPath").InnerText = ExeDir & "impbig.exe"
         doc.SelectSingleNode("/PlayerEditor/Settings/Preview").InnerText = preview.ToString
+        doc.SelectSingleNode("/PlayerEditor/Settings/Overs").InnerText = overs.ToString
         doc.Save(ExeDir & "bats.xml")
     End Sub
 
     ' Starts the editor already set up for the game copy, answering its roster dialog.
-    Function Start(Optional ByVal roster As String = "sample.ros", Optional ByVal preview As Boolean = False) As frmMain
-        Configure(Game, preview)
+    Function Start(Optional ByVal roster As String = "sample.ros", Optional ByVal preview As Boolean = False, Optional ByVal overs As Boolean = True) As frmMain
+        ' The first run saves the chosen folder with a backslash after it.
+        Configure(Game.TrimEnd("/"c) & "\", preview, overs)
         Answer(PickFile(Game & roster, If(roster.EndsWith(".cdf"), 2, 1)))
         Return Open()
     End Function
@@ -205,6 +207,20 @@ Module Harness
             fs.Read(b, 0, 360)
         End Using
         Return b
+    End Function
+
+    ' The 20 player IDs of a team's squad as the roster file holds them now.
+    Function Squad(ByVal team As Integer) As String
+        Dim b(39) As Byte
+        Using fs As New FileStream(Game & "sample.ros", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            fs.Seek(&H1C + team * 2808, SeekOrigin.Begin)
+            fs.Read(b, 0, 40)
+        End Using
+        Dim ids As New List(Of String)
+        For i As Integer = 0 To 19
+            ids.Add(BitConverter.ToInt16(b, i * 2).ToString)
+        Next
+        Return String.Join(",", ids)
     End Function
 
     Sub Check(ByVal ok As Boolean, ByVal what As String)

@@ -117,4 +117,188 @@ Module JobTests
         Same(100, editor.cbocommentary.SelectedIndex, "commentary name")
         Same("77", editor.txtBatInnings.Text, "Test innings")
     End Sub
+
+    Public Sub Job07_StatisticsModesInBalls()
+        Dim editor As frmMain = Start(overs:=False)
+        editor.cboPlayer.SelectedIndex = 1
+        editor.cboStatisticsMode.SelectedIndex = 2
+        Dim r() As Byte = Record(1)
+        Dim innings As Integer = BitConverter.ToInt16(r, 60), notouts As Integer = BitConverter.ToInt16(r, 62)
+        Same(innings, editor.txtBatInnings.Text, "FC innings")
+        Same(BitConverter.ToInt16(r, 64) * 6, CType(Hidden(editor, "txtBowlOvers"), TextBox).Text, "FC bowling in balls")
+        Same(Format(BitConverter.ToUInt16(r, 70) / (innings - notouts), "###0.00"), CType(Hidden(editor, "txtBatAverage"), TextBox).Text, "FC batting average")
+        Same("Balls", CType(Hidden(editor, "lbloversballs"), Label).Text, "bowling label")
+    End Sub
+
+    Public Sub Job10_EditSquad()
+        Dim editor As frmMain = Start()
+        ShowTab(editor.TabPage10)
+        editor.cboteams.SelectedIndex = 2
+        Same("3,4,5,6,7,8,9,10,11,12,13,14,15,16,17,18,19,20,21,22", Squad(2), "squad as stored")
+        editor.lstteamplayers.SelectedIndex = 1
+        editor.btnout.PerformClick()
+        Same("19/20", editor.lblsquadnumber.Text, "player removed")
+        CType(Hidden(editor, "MyListBox"), ListBoxIcon).SelectedIndex = 29
+        editor.btnin.PerformClick()
+        Same("20/20", editor.lblsquadnumber.Text, "player added")
+        editor.lstteamplayers.SelectedIndex = 5
+        editor.btnup.PerformClick()
+        editor.cbocaptain.SelectedIndex = 2
+        editor.lstteamplayers.SelectedIndex = 0
+        editor.updplayernumber.Value = 99
+        editor.SaveToolStripButton.PerformClick()
+        Same("3,30,5,6,8,7,9,10,11,12,13,14,15,16,17,18,19,20,21,22", Squad(2), "squad written")
+        editor = Reopen()
+        ShowTab(editor.TabPage10)
+        editor.cboteams.SelectedIndex = 2
+        Same("Ennis A", TrimPlayerName(editor.cbocaptain.Text), "captain")
+        Same(99, editor.updplayernumber.Value, "shirt number")
+    End Sub
+
+    Public Sub Job11_RenameTeam()
+        Dim editor As frmMain = Start()
+        ShowTab(editor.TabPage10)
+        editor.cboteams.SelectedIndex = 4
+        CType(Hidden(editor, "textBox7"), TextBox).Text = "Renamed Eleven"
+        CType(Hidden(editor, "textBox8"), TextBox).Text = "Renamed"
+        CType(Hidden(editor, "textBox9"), TextBox).Text = "REN"
+        editor.SaveToolStripButton.PerformClick()
+        editor = Reopen()
+        Same("Renamed Eleven", TrimPlayerName(editor.cboteams.Items(4)), "team list")
+        editor.cboteams.SelectedIndex = 4
+        Same("Renamed/REN", TrimPlayerName(CType(Hidden(editor, "textBox8"), TextBox).Text) & "/" & CType(Hidden(editor, "textBox9"), TextBox).Text, "short name and abbreviation")
+    End Sub
+
+    Public Sub Job12_ExportSquad()
+        Dim editor As frmMain = Start()
+        ShowTab(editor.TabPage10)
+        editor.cboteams.SelectedIndex = 1
+        Answer(PickFile(Game & "team.lst"), Click("OK"))
+        editor.btnteamexport.PerformClick()
+        Dim lst() As Byte = File.ReadAllBytes(Game & "team.lst")
+        Same(48, lst.Length, "squad file length")
+        Same(3, BitConverter.ToInt16(lst, 2), "second player")
+    End Sub
+
+    Public Sub Job13_ImportSquad()
+        Dim editor As frmMain = Start()
+        ShowTab(editor.TabPage10)
+        Dim lst(47) As Byte
+        For i As Integer = 0 To 19
+            BitConverter.GetBytes(CShort(40 - i)).CopyTo(lst, i * 2)
+        Next
+        File.WriteAllBytes(Game & "team.lst", lst)
+        editor.cboteams.SelectedIndex = 6
+        Answer(PickFile(Game & "team.lst"), Click("Yes"), Click("OK"))
+        editor.btnteamimport.PerformClick()
+        Same("40,39,38,37,36,35,34,33,32,31,30,29,28,27,26,25,24,23,22,21", Squad(6), "squad replaced")
+        Same("Todd B", TrimPlayerName(editor.lstteamplayers.Items(0)), "squad list")
+    End Sub
+
+    Public Sub Job14_MultipleAbilityChangerSetsAll()
+        Dim editor As frmMain = Start()
+        editor.cboattribute.SelectedIndex = 2
+        editor.cbochoice.SelectedIndex = 0
+        editor.updvalue.Value = 50
+        Answer(Click("OK"))
+        editor.SaveToolStripButton.PerformClick()
+        For Each i As Integer In New Integer() {0, 17, 39, 600}
+            Same(scaledown(50), (BitConverter.ToUInt32(Record(i), 100) \ 64) Mod 64, "attack of record " & i)
+        Next
+    End Sub
+
+    Public Sub Job15_SettingsSavedOnOk()
+        Dim editor As frmMain = Start()
+        editor.btnsettings.PerformClick()
+        Dim settings As frmSettings = Global.PlayerEditor.My.MyProject.Forms.frmSettings
+        settings.chkshowpreviews.Checked = True
+        settings.rbnshowballs.Checked = True
+        settings.btnok.PerformClick()
+        Dim doc As New Xml.XmlDocument
+        doc.Load(ExeDir & "bats.xml")
+        Same("True/False", doc.SelectSingleNode("/PlayerEditor/Settings/Preview").InnerText & "/" & doc.SelectSingleNode("/PlayerEditor/Settings/Overs").InnerText, "settings saved")
+        Same("Balls", CType(Hidden(editor, "lbloversballs"), Label).Text, "bowling label")
+        editor.btnsettings.PerformClick()
+        settings = Global.PlayerEditor.My.MyProject.Forms.frmSettings
+        settings.chkshowpreviews.Checked = False
+        settings.btncancel.PerformClick()
+        doc.Load(ExeDir & "bats.xml")
+        Same("True", doc.SelectSingleNode("/PlayerEditor/Settings/Preview").InnerText, "Cancel leaves the settings")
+    End Sub
+
+    Public Sub Job16_FacePreview()
+        Dim editor As frmMain = Start(preview:=True)
+        editor.cboPlayer.SelectedIndex = 14
+        Check(editor.PicFace.ImageLocation.EndsWith("face.png"), "face shown")
+        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "face.png"), 1, 3), "face picture")
+    End Sub
+
+    Public Sub Job17_BatPreview()
+        Dim editor As frmMain = Start(preview:=True)
+        editor.cboPlayer.SelectedIndex = 2
+        Check(editor.picbat.ImageLocation.EndsWith("bat.png"), "bat shown")
+        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "bat.png"), 1, 3), "bat picture")
+    End Sub
+
+    Public Sub Job18_UniqueFaceOnSave()
+        Dim editor As frmMain = Start()
+        editor.cboPlayer.SelectedIndex = 24
+        editor.rbnUniqueFace.Checked = True
+        editor.cbocpskin.SelectedIndex = 2
+        Dim face As String = Game & "41001.big", sunface As String = Game & "41002.big"
+        File.WriteAllText(face, "face")
+        File.WriteAllText(sunface, "sunface")
+        Answer(Click("OK"), PickFile(face), Click("OK"), PickFile(sunface), Click("OK"))
+        editor.SaveToolStripButton.PerformClick()
+        Same("face", File.ReadAllText(Game & editor.getMD5Hash("players/heads/25") & ".big"), "face copied under the player's name")
+        Same("sunface", File.ReadAllText(Game & editor.getMD5Hash("players/heads/25z") & ".big"), "suncream face copied")
+        Same(25, BitConverter.ToUInt16(Record(24), 356), "face number is the player's ID")
+        Dim doc As New Xml.XmlDocument
+        doc.Load(Game & "730eef3fd7726e43de955f21083ab000.xml")
+        Same("3", doc.SelectSingleNode("/config/players/player[@location='25']/@skin").Value, "player added with his skin")
+    End Sub
+
+    Public Sub Job18_GenericFaceOnSave()
+        Dim editor As frmMain = Start()
+        editor.cboPlayer.SelectedIndex = 3
+        editor.rbnGenericFace.Checked = True
+        editor.cbocpskin.SelectedIndex = 1
+        editor.SaveToolStripButton.PerformClick()
+        Dim face As Integer = BitConverter.ToUInt16(Record(3), 356)
+        Check(face >= 41031 AndAlso face <= 41054, "an asian generic face, got " & face)
+    End Sub
+
+    Public Sub Job19_DeliveriesOfBowlingType()
+        Dim editor As frmMain = Start()
+        editor.cbobowltype.SelectedIndex = 9
+        Same("Leg Break", editor.lblbowldelivery1.Text, "leg spinner")
+        editor.cbobowltype.SelectedIndex = 0
+        Same("Inswinger", editor.lblbowldelivery1.Text, "right fast")
+    End Sub
+
+    Public Sub Job20_CommentaryNameSavedAsCode()
+        Dim editor As frmMain = Start()
+        editor.cboPlayer.SelectedIndex = 3
+        Same(22, commentarynamestosave_module(), "code shown")
+        editor.cbocommentary.SelectedIndex = 150
+        editor.SaveToolStripButton.PerformClick()
+        Same(989, BitConverter.ToUInt16(Record(3), 2), "code saved")
+    End Sub
+
+    Public Sub Job21_AboutBox()
+        Dim editor As frmMain = Start()
+        Answer(Click("OK"))
+        editor.AboutToolStripButton.PerformClick()
+        Check(Said.Last.StartsWith("Player Editor for C07. Version "), "about box")
+    End Sub
+
+    Public Sub Job22_CloseReleasesRosterAndPreviews()
+        Dim editor As frmMain = Start(preview:=True)
+        editor.cboPlayer.SelectedIndex = 1
+        Check(File.Exists(ExeDir & "face.png"), "face preview made")
+        editor.Close()
+        Pump()
+        Check(Not File.Exists(ExeDir & "face.png") AndAlso Not File.Exists(ExeDir & "bat.png"), "preview files removed")
+        File.Open(Game & "sample.ros", FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+    End Sub
 End Module
