@@ -25,7 +25,9 @@ Public Class ListBoxIcon
             images.Draw(e.Graphics, left, e.Bounds.Top, imageIndex)
             left += images.ImageSize.Width + 2
         End If
-        TextRenderer.DrawText(e.Graphics, text, e.Font, New Point(left, e.Bounds.Top), e.ForeColor)
+        Using brush As New SolidBrush(e.ForeColor)
+            e.Graphics.DrawString(text, e.Font, brush, left, e.Bounds.Top)
+        End Using
     End Sub
 End Class
 

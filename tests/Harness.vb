@@ -23,7 +23,7 @@ Module Harness
     Function Main(ByVal args() As String) As Integer
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
         Process.Start(ExeDir & "samples.exe", """" & Work & "/pristine""").WaitForExit()
-        batsXml = File.ReadAllText(ExeDir & "bats.xml")
+        batsXml = File.ReadAllText(Path.Combine(ExeDir, "..", "..", "..", "..", "src", "bats.xml"))
         ticker.Start()
         Dim passed, failed As Integer
         For Each t As Type In New Type() {GetType(JobTests), GetType(RuleTests)}
@@ -189,12 +189,13 @@ Module Harness
                 text = CStr(Hidden(f, "msgbox_text"))
                 Said.Add(text)
             End If
-            If answers.Count = 0 Then
-                problems.Add("unexpected dialog: " & text)
-                f.DialogResult = DialogResult.Cancel
-            Else
+            Try
+                If answers.Count = 0 Then Throw New Exception("unexpected dialog")
                 answers.Dequeue()(f)
-            End If
+            Catch ex As Exception
+                problems.Add(ex.Message & ": " & text)
+                f.DialogResult = DialogResult.Cancel
+            End Try
             Exit For
         Next
     End Sub

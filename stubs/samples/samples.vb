@@ -18,19 +18,19 @@ Module samples
         Directory.CreateDirectory(Path.Combine(game, "bats"))
         Dim gob As New List(Of KeyValuePair(Of String, Byte()))
         gob.Add(New KeyValuePair(Of String, Byte())("730eef3fd7726e43de955f21083ab000.xml", Encoding.ASCII.GetBytes("<config><players></players></config>")))
-        ' Faces 1-40 are the players' own and 41000-41070 the generic ones; 1-10 and 41000-41005
-        ' lie loose in the game folder, with suncream versions for 1-5, the rest in data.gob.
+        ' Faces 1-40 are the players' own and 41000-41070 the generic ones, each with its suncream
+        ' version ("z"); 1-10 and 41000-41005 lie loose in the game folder, the rest in data.gob.
         Dim face As Integer
         For face = 1 To 41070
             If face > Players AndAlso face < 41000 Then Continue For
-            Dim file As String = FaceFile(face.ToString)
-            Dim big() As Byte = BigArchive(New KeyValuePair(Of String, Byte())(face & ".dds", Dds(face)))
-            If face <= 10 OrElse (face >= 41000 AndAlso face <= 41005) Then
-                IO.File.WriteAllBytes(Path.Combine(game, file), big)
-                If face <= 5 Then IO.File.WriteAllBytes(Path.Combine(game, FaceFile(face & "z")), BigArchive(New KeyValuePair(Of String, Byte())(face & "z.dds", Dds(face + 500))))
-            Else
-                gob.Add(New KeyValuePair(Of String, Byte())(file, big))
-            End If
+            For Each head As String In New String() {face.ToString, face & "z"}
+                Dim big() As Byte = BigArchive(New KeyValuePair(Of String, Byte())(head & ".dds", Dds(face + head.Length)))
+                If face <= 10 OrElse (face >= 41000 AndAlso face <= 41005) Then
+                    IO.File.WriteAllBytes(Path.Combine(game, FaceFile(head)), big)
+                Else
+                    gob.Add(New KeyValuePair(Of String, Byte())(FaceFile(head), big))
+                End If
+            Next
         Next
         IO.File.WriteAllBytes(Path.Combine(game, "data", "data.gob"), BigArchive(gob.ToArray))
         Dim bat As Integer
@@ -168,9 +168,9 @@ Module samples
             Next
             ms.Seek(r + 128, SeekOrigin.Begin)
             w.Write(CUShort(Rand(64)))
-            w.Write(New Byte() {CByte(IIf(p Mod 2 = 0, 0, &H80)), CByte(IIf(p Mod 3 = 0, 8, 1)), CByte(Rand(3) * 16 + p Mod 10), CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(128))})
+            w.Write(New Byte() {CByte(IIf(p Mod 2 = 0, 0, &H80)), CByte(IIf(p Mod 3 = 0, 8, 1)), CByte(Rand(3) * 16 + p Mod 10), CByte(Rand(4) * 64 + Rand(2) * 16 + Rand(16)), CByte(Rand(16) * 16 + Rand(2) * 8 + Rand(2)), CByte(Rand(128))})
             ' High scores and best bowling of the four modes, packed as the editor stores them.
-            Dim hs As Integer = Rand(250)
+            Dim hs As Integer = 1 + Rand(249)
             ms.Seek(r + 140, SeekOrigin.Begin)
             w.Write(New Byte() {CByte((hs Mod 4) * 64), CByte(hs \ 4), 14})
             ms.Seek(r + 144, SeekOrigin.Begin)
@@ -180,9 +180,9 @@ Module samples
             ms.Seek(r + 154, SeekOrigin.Begin)
             w.Write(New Byte() {CByte((hs Mod 8) * 32), CByte(hs \ 8), 0, CByte((hs Mod 64) \ 4 * 16 + (hs Mod 4) * 4), CByte(hs \ 64), 0, CByte(Rand(120))})
             ms.Seek(r + 200, SeekOrigin.Begin)
-            w.Write(New Byte() {CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(256))})
+            w.Write(New Byte() {CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(256)), CByte(Rand(32)), CByte(Rand(256)), CByte(Rand(256))})
             ms.Seek(r + 211, SeekOrigin.Begin)
-            w.Write(New Byte() {CByte(p Mod 4), CByte(Rand(128))})
+            w.Write(New Byte() {CByte(p Mod 4), CByte(Rand(2) * 128 + Rand(4) * 16 + Rand(4) + New Integer() {0, 4, 8, 64}(Rand(4)))})
             ms.Seek(r + 216, SeekOrigin.Begin)
             w.Write(Nationalities(p Mod 18))
             ms.Seek(r + 348, SeekOrigin.Begin)
