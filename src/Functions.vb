@@ -1417,7 +1417,7 @@ Partial Module Functions
         bw.Write(height)
         bw.Write(width)
         bw.Write(IIf(fourcc = "", width * 4, size))
-        bw.Write(New Byte(55) {})
+        bw.Write(New Byte(51) {})
         bw.Write(32)
         If fourcc = "" Then
             bw.Write(&H41)

@@ -96,4 +96,23 @@ Module RuleTests
         Same("Are you sure that you want to replace Cole A with Irwin A", Said(0), "asks first")
         Check(before.SequenceEqual(File.ReadAllBytes(Game & "sample.ros")), "roster unchanged")
     End Sub
+
+    Public Sub BatPreviewFromDxtWhenConverterCannot()
+        ' fshconv writes no BMP for a DXT1 picture, so the preview goes through FSHtoDDS.
+        Using w As New BinaryWriter(File.Create(Game & "bats/bat1.fsh"))
+            w.Write(Text.Encoding.ASCII.GetBytes("SHPI"))
+            w.Write(296)
+            w.Write(1)
+            w.Write(Text.Encoding.ASCII.GetBytes("G264bat1"))
+            w.Write(24)
+            w.Write(&H60 Or (272 << 8))
+            w.Write(CShort(16))
+            w.Write(CShort(32))
+            w.Write(New Byte(7) {})
+            w.Write(Enumerable.Repeat(CByte(&H5A), 256).ToArray)
+        End Using
+        Dim editor As frmMain = Start(preview:=True)
+        editor.updBat.Value = 1
+        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "bat.png"), 1, 3), "bat picture")
+    End Sub
 End Module
