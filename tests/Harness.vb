@@ -200,23 +200,24 @@ Module Harness
         Next
     End Sub
 
-    ' The 360 bytes of a player record as the roster file holds them now.
-    Function Record(ByVal index As Integer, Optional ByVal roster As String = "sample.ros") As Byte()
-        Dim b(359) As Byte
-        Using fs As New FileStream(Game & roster, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            fs.Seek(If(roster.EndsWith(".cdf"), &H4, &H2DF04) + index * 360, SeekOrigin.Begin)
-            fs.Read(b, 0, 360)
+    ' Bytes of the PC sample roster as the file holds them now, while the editor has it open.
+    Function Roster(ByVal offset As Integer, ByVal count As Integer) As Byte()
+        Dim b(count - 1) As Byte
+        Using fs As New FileStream(Game & "sample.ros", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+            fs.Seek(offset, SeekOrigin.Begin)
+            fs.Read(b, 0, count)
         End Using
         Return b
     End Function
 
+    ' The 360 bytes of a player record.
+    Function Record(ByVal index As Integer) As Byte()
+        Return Roster(&H2DF04 + index * 360, 360)
+    End Function
+
     ' The 20 player IDs of a team's squad as the roster file holds them now.
     Function Squad(ByVal team As Integer) As String
-        Dim b(39) As Byte
-        Using fs As New FileStream(Game & "sample.ros", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-            fs.Seek(&H1C + team * 2808, SeekOrigin.Begin)
-            fs.Read(b, 0, 40)
-        End Using
+        Dim b() As Byte = Roster(&H1C + team * 2808, 40)
         Dim ids As New List(Of String)
         For i As Integer = 0 To 19
             ids.Add(BitConverter.ToInt16(b, i * 2).ToString)
