@@ -29,7 +29,15 @@ Module Harness
         For Each t As Type In New Type() {GetType(JobTests), GetType(RuleTests)}
             For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly)
                 If args.Length > 0 AndAlso Not m.Name.Contains(args(0)) Then Continue For
+                ' A test that hangs ends the run instead of holding it.
+                Dim name As String = m.Name
+                Dim watchdog As New Threading.Timer(Sub()
+                                                        Console.WriteLine("FAIL " & name & ": no end after 3 minutes")
+                                                        Console.WriteLine(passed & " passed, " & failed + 1 & " failed")
+                                                        Environment.Exit(1)
+                                                    End Sub, Nothing, 180000, Threading.Timeout.Infinite)
                 Dim failure As String = RunOne(m)
+                watchdog.Dispose()
                 If failure Is Nothing Then
                     passed += 1
                     Console.WriteLine("PASS " & m.Name)
@@ -189,13 +197,17 @@ Module Harness
                 text = CStr(Hidden(f, "msgbox_text"))
                 Said.Add(text)
             End If
-            Try
-                If answers.Count = 0 Then Throw New Exception("unexpected dialog")
-                answers.Dequeue()(f)
-            Catch ex As Exception
-                problems.Add(ex.Message & ": " & text)
-                f.DialogResult = DialogResult.Cancel
-            End Try
+            ' The answer runs after this tick, so a dialog that it opens gets answered too.
+            Dim dialog As Form = f
+            f.BeginInvoke(Sub()
+                              Try
+                                  If answers.Count = 0 Then Throw New Exception("unexpected dialog")
+                                  answers.Dequeue()(dialog)
+                              Catch ex As Exception
+                                  problems.Add(ex.Message & ": " & text)
+                                  dialog.DialogResult = DialogResult.Cancel
+                              End Try
+                          End Sub)
             Exit For
         Next
     End Sub
