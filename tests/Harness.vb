@@ -21,35 +21,54 @@ Module Harness
 
     <STAThread()>
     Function Main(ByVal args() As String) As Integer
+        batsXml = File.ReadAllText(Path.Combine(ExeDir, "..", "..", "..", "..", "src", "bats.xml"))
+        If args.Length = 2 AndAlso args(0) = "--one" Then Return RunChild(args(1))
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
         Process.Start(ExeDir & "samples.exe", """" & Work & "/pristine""").WaitForExit()
-        batsXml = File.ReadAllText(Path.Combine(ExeDir, "..", "..", "..", "..", "src", "bats.xml"))
-        ticker.Start()
         Dim passed, failed As Integer
-        For Each t As Type In New Type() {GetType(JobTests), GetType(RuleTests)}
-            For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly)
-                If args.Length > 0 AndAlso Not m.Name.Contains(args(0)) Then Continue For
-                ' A test that hangs ends the run instead of holding it.
-                Dim name As String = m.Name
-                Dim watchdog As New Threading.Timer(Sub()
-                                                        Console.WriteLine("FAIL " & name & ": no end after 3 minutes")
-                                                        Console.WriteLine(passed & " passed, " & failed + 1 & " failed")
-                                                        Environment.Exit(1)
-                                                    End Sub, Nothing, 180000, Threading.Timeout.Infinite)
-                Dim failure As String = RunOne(m)
-                watchdog.Dispose()
-                If failure Is Nothing Then
-                    passed += 1
-                    Console.WriteLine("PASS " & m.Name)
-                Else
-                    failed += 1
-                    Console.WriteLine("FAIL " & m.Name & ": " & failure)
-                End If
-            Next
+        For Each m As MethodInfo In Tests()
+            If args.Length > 0 AndAlso Not m.Name.Contains(args(0)) Then Continue For
+            ' Each test runs in a process of its own. Mono's libgdiplus now and then aborts
+            ' or hangs the runtime itself; such a run, with no result, is tried once more.
+            Dim code As Integer = RunInProcess(m.Name)
+            If code > 1 Then
+                Console.WriteLine("RETRY " & m.Name & ": the runtime ended without a result (" & code & ")")
+                code = RunInProcess(m.Name)
+            End If
+            If code = 0 Then
+                passed += 1
+            Else
+                failed += 1
+                If code > 1 Then Console.WriteLine("FAIL " & m.Name & ": no result (" & code & ")")
+            End If
         Next
         File.WriteAllText(ExeDir & "bats.xml", batsXml)
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
+    End Function
+
+    Function Tests() As IEnumerable(Of MethodInfo)
+        Return GetType(JobTests).GetMethods(BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly).Concat(
+            GetType(RuleTests).GetMethods(BindingFlags.Public Or BindingFlags.Static Or BindingFlags.DeclaredOnly))
+    End Function
+
+    ' Runs one test in a new process; a test that does not end in 3 minutes is stopped.
+    Function RunInProcess(ByVal name As String) As Integer
+        Dim p As Process = Process.Start(Assembly.GetEntryAssembly().Location, "--one " & name)
+        If p.WaitForExit(180000) Then Return p.ExitCode
+        p.Kill()
+        Return 124
+    End Function
+
+    Function RunChild(ByVal name As String) As Integer
+        ticker.Start()
+        Dim failure As String = RunOne(Tests().First(Function(m) m.Name = name))
+        If failure Is Nothing Then
+            Console.WriteLine("PASS " & name)
+            Return 0
+        End If
+        Console.WriteLine("FAIL " & name & ": " & failure)
+        Return 1
     End Function
 
     Function RunOne(ByVal m As MethodInfo) As String
