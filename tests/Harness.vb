@@ -112,6 +112,13 @@ Module Harness
         doc.Save(ExeDir & "bats.xml")
     End Sub
 
+    ' A setting as bats.xml next to the exe holds it now.
+    Function Setting(ByVal name As String) As String
+        Dim doc As New XmlDocument
+        doc.Load(ExeDir & "bats.xml")
+        Return doc.SelectSingleNode("/PlayerEditor/Settings/" & name).InnerText
+    End Function
+
     ' Starts the editor already set up for the game copy, answering its roster dialog.
     Function Start(Optional ByVal roster As String = "sample.ros", Optional ByVal preview As Boolean = False, Optional ByVal overs As Boolean = True) As frmMain
         ' The first run saves the chosen folder with a backslash after it.

@@ -1,5 +1,4 @@
 ' One test for each job of the editor (shared/JOBS.md), driven through its window.
-Imports System.Xml
 Imports PlayerEditor
 
 Module JobTests
@@ -7,10 +6,8 @@ Module JobTests
         Answer(Click("Yes"), PickFolder(Game), PickFile(ExeDir & "impbig.exe"), PickFile(Game & "sample.ros"))
         Dim editor As frmMain = Open()
         Check(editor.Visible, "the main window is open")
-        Dim doc As New XmlDocument
-        doc.Load(ExeDir & "bats.xml")
-        Check(doc.SelectSingleNode("/PlayerEditor/Settings/C07Path").InnerText.StartsWith(Game), "C07Path saved")
-        Same(ExeDir & "impbig.exe", doc.SelectSingleNode("/PlayerEditor/Settings/ImpBigPath").InnerText, "ImpBigPath saved")
+        Check(Setting("C07Path").StartsWith(Game), "C07Path saved")
+        Same(ExeDir & "impbig.exe", Setting("ImpBigPath"), "ImpBigPath saved")
         Same(4, editor.lstbatfsh.Items.Count, "bats listed")
         Same(111, editor.lstfaceid.Items.Count, "faces listed")
     End Sub
@@ -214,16 +211,13 @@ Module JobTests
         settings.chkshowpreviews.Checked = True
         settings.rbnshowballs.Checked = True
         settings.btnok.PerformClick()
-        Dim doc As New Xml.XmlDocument
-        doc.Load(ExeDir & "bats.xml")
-        Same("True/False", doc.SelectSingleNode("/PlayerEditor/Settings/Preview").InnerText & "/" & doc.SelectSingleNode("/PlayerEditor/Settings/Overs").InnerText, "settings saved")
+        Same("True/False", Setting("Preview") & "/" & Setting("Overs"), "settings saved")
         Same("Balls", CType(Hidden(editor, "lbloversballs"), Label).Text, "bowling label")
         editor.btnsettings.PerformClick()
         settings = Global.PlayerEditor.My.MyProject.Forms.frmSettings
         settings.chkshowpreviews.Checked = False
         settings.btncancel.PerformClick()
-        doc.Load(ExeDir & "bats.xml")
-        Same("True", doc.SelectSingleNode("/PlayerEditor/Settings/Preview").InnerText, "Cancel leaves the settings")
+        Same("True", Setting("Preview"), "Cancel leaves the settings")
     End Sub
 
     Public Sub Job16_FacePreview()

@@ -80,9 +80,7 @@ Module RuleTests
         Dim editor As frmMain = Open()
         Same("You have to select the correct cricket07 path", Said.Last, "refusal")
         Check(Not editor.Visible, "the window closes")
-        Dim doc As New Xml.XmlDocument
-        doc.Load(ExeDir & "bats.xml")
-        Same("", doc.SelectSingleNode("/PlayerEditor/Settings/C07Path").InnerText, "nothing saved")
+        Same("", Setting("C07Path"), "nothing saved")
     End Sub
 
     Public Sub ImportAnsweredNoLeavesRoster()
