@@ -151,6 +151,7 @@ Partial Public Class frmMain
             ' message and closes the form.
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
+            Exit Sub
         Finally
         End Try
 

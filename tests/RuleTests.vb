@@ -76,7 +76,7 @@ Module RuleTests
     End Sub
 
     Public Sub FirstRunRefusesFolderWithoutDataGob()
-        Answer(Click("Yes"), PickFolder(Game & "bats"), Click("OK"), Click("Cancel"))
+        Answer(Click("Yes"), PickFolder(Game & "bats"), Click("OK"))
         Dim editor As frmMain = Open()
         Same("You have to select the correct cricket07 path", Said.Last, "refusal")
         Check(Not editor.Visible, "the window closes")
