@@ -119,6 +119,11 @@ Module Harness
         Return doc.SelectSingleNode("/PlayerEditor/Settings/" & name).InnerText
     End Function
 
+    ' The letters a picture file starts with after its first byte: "PNG" for a PNG.
+    Function PictureKind(ByVal file As String) As String
+        Return Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file), 1, 3)
+    End Function
+
     ' Starts the editor already set up for the game copy, answering its roster dialog.
     Function Start(Optional ByVal roster As String = "sample.ros", Optional ByVal preview As Boolean = False, Optional ByVal overs As Boolean = True) As frmMain
         ' The first run saves the chosen folder with a backslash after it.

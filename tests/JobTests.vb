@@ -224,14 +224,14 @@ Module JobTests
         Dim editor As frmMain = Start(preview:=True)
         editor.cboPlayer.SelectedIndex = 14
         Check(editor.PicFace.ImageLocation.EndsWith("face.png"), "face shown")
-        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "face.png"), 1, 3), "face picture")
+        Same("PNG", PictureKind(ExeDir & "face.png"), "face picture")
     End Sub
 
     Public Sub Job17_BatPreview()
         Dim editor As frmMain = Start(preview:=True)
         editor.cboPlayer.SelectedIndex = 2
         Check(editor.picbat.ImageLocation.EndsWith("bat.png"), "bat shown")
-        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "bat.png"), 1, 3), "bat picture")
+        Same("PNG", PictureKind(ExeDir & "bat.png"), "bat picture")
     End Sub
 
     Public Sub Job18_UniqueFaceOnSave()

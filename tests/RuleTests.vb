@@ -111,6 +111,6 @@ Module RuleTests
         End Using
         Dim editor As frmMain = Start(preview:=True)
         editor.updBat.Value = 1
-        Same("PNG", Text.Encoding.ASCII.GetString(File.ReadAllBytes(ExeDir & "bat.png"), 1, 3), "bat picture")
+        Same("PNG", PictureKind(ExeDir & "bat.png"), "bat picture")
     End Sub
 End Module
