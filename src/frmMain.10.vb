@@ -13,8 +13,9 @@ Partial Public Class frmMain
         With OpenFileDialog1
             .Reset()
             .Filter = "Cricket 2007 roster/tournament file|*.ros;*.tmt|PS2 C07 roster file|*.cdf"
+            ' Cancel closes the editor only when no roster is open yet.
             If .ShowDialog = Windows.Forms.DialogResult.Cancel Then
-                Me.Close()
+                If IsNothing(FS) Then Me.Close()
             End If
             file = .FileName
         End With
@@ -97,6 +98,8 @@ Partial Public Class frmMain
             .Height = 21
             .Width = 105
         End With
+        RemoveHandler MyComboBox.Click, AddressOf MyComboBox_ClickEvent
+        RemoveHandler MyComboBox.SelectedIndexChanged, AddressOf MyComboBox_SelectedIndexChanged
         AddHandler MyComboBox.Click, New EventHandler(AddressOf MyComboBox_ClickEvent)
         AddHandler MyComboBox.SelectedIndexChanged, New EventHandler(AddressOf MyComboBox_SelectedIndexChanged)
         cboPlayer.SelectedIndex = 0
@@ -145,7 +148,7 @@ Partial Public Class frmMain
             filechooser = .ShowDialog
         End With
         If filechooser = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        newfile = New BinaryWriter(New FileStream(SaveFileDialog1.FileName, FileMode.OpenOrCreate, FileAccess.Write))
+        newfile = New BinaryWriter(New FileStream(SaveFileDialog1.FileName, FileMode.Create, FileAccess.Write))
 
         ' lstplayers may be filtered. cbofilterids runs in step with it and holds each row's id
         ' text. Looking that text up in cboplayerid gives the record's position in the whole

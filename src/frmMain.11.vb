@@ -100,11 +100,11 @@ Partial Public Class frmMain
                                             ' throws OverflowException above 255.
                                             c = CByte(updvalue.Value)
                                             ' The notice is raised on the first record only, so it
-                                            ' appears once per run instead of 1101 times. The edit
-                                            ' itself is applied to every record, including the
-                                            ' first.
+                                            ' appears once per run instead of 1101 times. OK applies
+                                            ' the edit to every record, including the first; Cancel
+                                            ' ends the change before this word is written.
                                             If playerid = 0 Then
-                                                MsgBox("This will set all concentration abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all concentration abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             ' Comparing before subtracting keeps the result at 0
@@ -117,7 +117,7 @@ Partial Public Class frmMain
                                                 c = CByte(c - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all concentration abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all concentration abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             ' The sum is checked as Decimal before CByte, so it
@@ -129,7 +129,7 @@ Partial Public Class frmMain
                                                 c = CByte(c + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all concentration abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all concentration abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             ' The factor is parsed from the label text with CDbl,
@@ -143,7 +143,7 @@ Partial Public Class frmMain
                                                 c = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all concentration abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all concentration abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 2
@@ -151,7 +151,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all attack abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all attack abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -160,7 +160,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all attack abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all attack abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -169,7 +169,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all attack abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all attack abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -177,7 +177,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all attack abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all attack abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 3
@@ -185,7 +185,7 @@ Partial Public Class frmMain
                                         Case 0
                                             e = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all defence abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all defence abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= e Then
@@ -194,7 +194,7 @@ Partial Public Class frmMain
                                                 e = CByte(e - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all defence abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all defence abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + e >= 100 Then
@@ -203,7 +203,7 @@ Partial Public Class frmMain
                                                 e = CByte(e + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all defence abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all defence abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             e = CByte(Int(e * CDbl(lblscaleabilities.Text)))
@@ -211,7 +211,7 @@ Partial Public Class frmMain
                                                 e = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all defence abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all defence abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 4
@@ -219,7 +219,7 @@ Partial Public Class frmMain
                                         Case 0
                                             f = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all offside abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all offside abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= f Then
@@ -228,7 +228,7 @@ Partial Public Class frmMain
                                                 f = CByte(f - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all offside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all offside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + f >= 100 Then
@@ -237,7 +237,7 @@ Partial Public Class frmMain
                                                 f = CByte(f + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all offside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all offside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             f = CByte(Int(f * CDbl(lblscaleabilities.Text)))
@@ -245,7 +245,7 @@ Partial Public Class frmMain
                                                 f = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all offside abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all offside abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 5
@@ -253,7 +253,7 @@ Partial Public Class frmMain
                                         Case 0
                                             g = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all legside abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all legside abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= g Then
@@ -262,7 +262,7 @@ Partial Public Class frmMain
                                                 g = CByte(g - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all legside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all legside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + g >= 100 Then
@@ -271,7 +271,7 @@ Partial Public Class frmMain
                                                 g = CByte(g + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all legside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all legside abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             g = CByte(Int(g * CDbl(lblscaleabilities.Text)))
@@ -279,7 +279,7 @@ Partial Public Class frmMain
                                                 g = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all legside abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all legside abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -292,7 +292,7 @@ Partial Public Class frmMain
                                         Case 0
                                             c = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all straight abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all straight abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= c Then
@@ -301,7 +301,7 @@ Partial Public Class frmMain
                                                 c = CByte(c - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all straight abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all straight abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + c >= 100 Then
@@ -310,7 +310,7 @@ Partial Public Class frmMain
                                                 c = CByte(c + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all straight abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all straight abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             c = CByte(Int(c * CDbl(lblscaleabilities.Text)))
@@ -318,7 +318,7 @@ Partial Public Class frmMain
                                                 c = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all straight abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all straight abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 7
@@ -326,7 +326,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all front foot abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all front foot abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -335,7 +335,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all front foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all front foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -344,7 +344,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all front foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all front foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -352,7 +352,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all front foot abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all front foot abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 8
@@ -360,7 +360,7 @@ Partial Public Class frmMain
                                         Case 0
                                             e = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all back foot abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all back foot abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= e Then
@@ -369,7 +369,7 @@ Partial Public Class frmMain
                                                 e = CByte(e - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all back foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all back foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + e >= 100 Then
@@ -378,7 +378,7 @@ Partial Public Class frmMain
                                                 e = CByte(e + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all back foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all back foot abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             e = CByte(Int(e * CDbl(lblscaleabilities.Text)))
@@ -386,7 +386,7 @@ Partial Public Class frmMain
                                                 e = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all back foot abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all back foot abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -399,7 +399,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all skill abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all skill abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -408,7 +408,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all skill abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all skill abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -417,7 +417,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all skill abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all skill abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -425,7 +425,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all skill abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all skill abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 10
@@ -433,7 +433,7 @@ Partial Public Class frmMain
                                         Case 0
                                             f = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all resilience abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all resilience abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= f Then
@@ -442,7 +442,7 @@ Partial Public Class frmMain
                                                 f = CByte(f - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all resilience abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all resilience abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + f >= 100 Then
@@ -451,7 +451,7 @@ Partial Public Class frmMain
                                                 f = CByte(f + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all resilience abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all resilience abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             f = CByte(Int(f * CDbl(lblscaleabilities.Text)))
@@ -459,7 +459,7 @@ Partial Public Class frmMain
                                                 f = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all resilience abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all resilience abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -472,7 +472,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all disclipline abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all disclipline abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -481,7 +481,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all disclipline abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all disclipline abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -490,7 +490,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all disclipline abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all disclipline abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -498,7 +498,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all discipline abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all discipline abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 12
@@ -506,7 +506,7 @@ Partial Public Class frmMain
                                         Case 0
                                             e = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all accuracy abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all accuracy abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= e Then
@@ -515,7 +515,7 @@ Partial Public Class frmMain
                                                 e = CByte(e - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + e >= 100 Then
@@ -524,7 +524,7 @@ Partial Public Class frmMain
                                                 e = CByte(e + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             e = CByte(Int(e * CDbl(lblscaleabilities.Text)))
@@ -532,7 +532,7 @@ Partial Public Class frmMain
                                                 e = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all accuracy abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all accuracy abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 13
@@ -540,7 +540,7 @@ Partial Public Class frmMain
                                         Case 0
                                             f = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all seam abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all seam abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= f Then
@@ -549,7 +549,7 @@ Partial Public Class frmMain
                                                 f = CByte(f - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all seam abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all seam abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + f >= 100 Then
@@ -558,7 +558,7 @@ Partial Public Class frmMain
                                                 f = CByte(f + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all seam abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all seam abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             f = CByte(Int(f * CDbl(lblscaleabilities.Text)))
@@ -566,7 +566,7 @@ Partial Public Class frmMain
                                                 f = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all seam abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all seam abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 14
@@ -574,7 +574,7 @@ Partial Public Class frmMain
                                         Case 0
                                             g = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all bouncer abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all bouncer abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= g Then
@@ -583,7 +583,7 @@ Partial Public Class frmMain
                                                 g = CByte(g - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all bouncer abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all bouncer abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + g >= 100 Then
@@ -592,7 +592,7 @@ Partial Public Class frmMain
                                                 g = CByte(g + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all bouncer abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all bouncer abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             g = CByte(Int(g * CDbl(lblscaleabilities.Text)))
@@ -600,7 +600,7 @@ Partial Public Class frmMain
                                                 g = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all bouncer abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all bouncer abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -613,7 +613,7 @@ Partial Public Class frmMain
                                         Case 0
                                             c = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all slower ball abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all slower ball abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= c Then
@@ -622,7 +622,7 @@ Partial Public Class frmMain
                                                 c = CByte(c - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all slower ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all slower ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + c >= 100 Then
@@ -631,7 +631,7 @@ Partial Public Class frmMain
                                                 c = CByte(c + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all slower ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all slower ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             c = CByte(Int(c * CDbl(lblscaleabilities.Text)))
@@ -639,7 +639,7 @@ Partial Public Class frmMain
                                                 c = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all slower ball abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all slower ball abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 16
@@ -647,7 +647,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all spin abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all spin abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -656,7 +656,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all spin abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all spin abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -665,7 +665,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all spin abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all spin abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -673,7 +673,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all spin abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all spin abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 17
@@ -681,7 +681,7 @@ Partial Public Class frmMain
                                         Case 0
                                             e = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all arm ball abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all arm ball abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= e Then
@@ -690,7 +690,7 @@ Partial Public Class frmMain
                                                 e = CByte(e - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all arm ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all arm ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + e >= 100 Then
@@ -699,7 +699,7 @@ Partial Public Class frmMain
                                                 e = CByte(e + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all arm ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all arm ball abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             e = CByte(Int(e * CDbl(lblscaleabilities.Text)))
@@ -707,7 +707,7 @@ Partial Public Class frmMain
                                                 e = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all arm ball abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all arm ball abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 18
@@ -715,7 +715,7 @@ Partial Public Class frmMain
                                         Case 0
                                             f = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all googly abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all googly abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= f Then
@@ -724,7 +724,7 @@ Partial Public Class frmMain
                                                 f = CByte(f - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all googly abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all googly abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + f >= 100 Then
@@ -733,7 +733,7 @@ Partial Public Class frmMain
                                                 f = CByte(f + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all googly abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all googly abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             f = CByte(Int(f * CDbl(lblscaleabilities.Text)))
@@ -741,7 +741,7 @@ Partial Public Class frmMain
                                                 f = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all googly abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all googly abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 19
@@ -749,7 +749,7 @@ Partial Public Class frmMain
                                         Case 0
                                             g = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all flipper abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all flipper abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= g Then
@@ -758,7 +758,7 @@ Partial Public Class frmMain
                                                 g = CByte(g - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all flipper abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all flipper abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + g >= 100 Then
@@ -767,7 +767,7 @@ Partial Public Class frmMain
                                                 g = CByte(g + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all flipper abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all flipper abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             g = CByte(Int(g * CDbl(lblscaleabilities.Text)))
@@ -775,7 +775,7 @@ Partial Public Class frmMain
                                                 g = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all flipper abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all flipper abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -788,7 +788,7 @@ Partial Public Class frmMain
                                         Case 0
                                             c = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all inswing abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all inswing abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= c Then
@@ -797,7 +797,7 @@ Partial Public Class frmMain
                                                 c = CByte(c - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all inswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all inswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + c >= 100 Then
@@ -806,7 +806,7 @@ Partial Public Class frmMain
                                                 c = CByte(c + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all inswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all inswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             c = CByte(Int(c * CDbl(lblscaleabilities.Text)))
@@ -814,7 +814,7 @@ Partial Public Class frmMain
                                                 c = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all inswing abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all inswing abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 21
@@ -822,7 +822,7 @@ Partial Public Class frmMain
                                         Case 0
                                             d = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all outswing abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all outswing abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= d Then
@@ -831,7 +831,7 @@ Partial Public Class frmMain
                                                 d = CByte(d - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all outswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all outswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + d >= 100 Then
@@ -840,7 +840,7 @@ Partial Public Class frmMain
                                                 d = CByte(d + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all outswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all outswing abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             d = CByte(Int(d * CDbl(lblscaleabilities.Text)))
@@ -848,7 +848,7 @@ Partial Public Class frmMain
                                                 d = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all outswing abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all outswing abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 22
@@ -856,7 +856,7 @@ Partial Public Class frmMain
                                         Case 0
                                             e = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all arm strength abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all arm strength abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= e Then
@@ -865,7 +865,7 @@ Partial Public Class frmMain
                                                 e = CByte(e - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all arm strength abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all arm strength abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + e >= 100 Then
@@ -874,7 +874,7 @@ Partial Public Class frmMain
                                                 e = CByte(e + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all arm strength abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all arm strength abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             e = CByte(Int(e * CDbl(lblscaleabilities.Text)))
@@ -882,7 +882,7 @@ Partial Public Class frmMain
                                                 e = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all arm strength abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all arm strength abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 23
@@ -890,7 +890,7 @@ Partial Public Class frmMain
                                         Case 0
                                             f = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all fielding accuracy abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all fielding accuracy abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= f Then
@@ -899,7 +899,7 @@ Partial Public Class frmMain
                                                 f = CByte(f - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all fielding accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all fielding accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + f >= 100 Then
@@ -908,7 +908,7 @@ Partial Public Class frmMain
                                                 f = CByte(f + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all fielding accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all fielding accuracy abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             f = CByte(Int(f * CDbl(lblscaleabilities.Text)))
@@ -916,7 +916,7 @@ Partial Public Class frmMain
                                                 f = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all fielding accuracy abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all fielding accuracy abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                                 Case 24
@@ -924,7 +924,7 @@ Partial Public Class frmMain
                                         Case 0
                                             g = CByte(updvalue.Value)
                                             If playerid = 0 Then
-                                                MsgBox("This will set all agility abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will set all agility abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 1
                                             If updvalue.Value >= g Then
@@ -933,7 +933,7 @@ Partial Public Class frmMain
                                                 g = CByte(g - updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will reduce all agility abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will reduce all agility abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 2
                                             If updvalue.Value + g >= 100 Then
@@ -942,7 +942,7 @@ Partial Public Class frmMain
                                                 g = CByte(g + updvalue.Value)
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will increase all agility abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will increase all agility abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                         Case 3
                                             g = CByte(Int(g * CDbl(lblscaleabilities.Text)))
@@ -950,7 +950,7 @@ Partial Public Class frmMain
                                                 g = 100
                                             End If
                                             If playerid = 0 Then
-                                                MsgBox("This will scale all agility abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                                If MsgBox("This will scale all agility abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                             End If
                                     End Select
                             End Select
@@ -998,7 +998,7 @@ Partial Public Class frmMain
                             Case 0
                                 h = CByte(updvalue.Value)
                                 If playerid = 0 Then
-                                    MsgBox("This will set all stamina abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                    If MsgBox("This will set all stamina abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                 End If
                             Case 1
                                 ' The floor, cap and scale rules match the word fields exactly.
@@ -1008,7 +1008,7 @@ Partial Public Class frmMain
                                     h = CByte(h - updvalue.Value)
                                 End If
                                 If playerid = 0 Then
-                                    MsgBox("This will reduce all stamina abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                    If MsgBox("This will reduce all stamina abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                 End If
                             Case 2
                                 If updvalue.Value + h >= 100 Then
@@ -1017,7 +1017,7 @@ Partial Public Class frmMain
                                     h = CByte(h + updvalue.Value)
                                 End If
                                 If playerid = 0 Then
-                                    MsgBox("This will increase all stamina abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                                    If MsgBox("This will increase all stamina abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                 End If
                             Case 3
                                 h = CByte(Int(h * CDbl(lblscaleabilities.Text)))
@@ -1025,7 +1025,7 @@ Partial Public Class frmMain
                                     h = 100
                                 End If
                                 If playerid = 0 Then
-                                    MsgBox("This will scale all stamina abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                                    If MsgBox("This will scale all stamina abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                                 End If
                         End Select
                         ' The value is read again so its upper 10 bits can be put back around the
@@ -1062,7 +1062,7 @@ Partial Public Class frmMain
                         Case 0
                             ' For catching and speed, the notice comes before the loop, so it is
                             ' shown once without a record check.
-                            MsgBox("This will set all catching abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will set all catching abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 ' The result does not change from one record to the next, since
                                 ' updvalue stays the same throughout the loop.
@@ -1090,7 +1090,7 @@ Partial Public Class frmMain
                                 BW.Write(a)
                             Next
                         Case 1
-                            MsgBox("This will reduce all catching abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will reduce all catching abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 FS.Seek(startoffset + playerid * playlen + 135, SeekOrigin.Begin)
                                 e1 = BR.ReadByte
@@ -1126,7 +1126,7 @@ Partial Public Class frmMain
                                 BW.Write(a)
                             Next
                         Case 2
-                            MsgBox("This will increase all catching abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will increase all catching abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 ' The decode, edit and encode are the same as for lowering; only
                                 ' the edit step differs.
@@ -1159,7 +1159,7 @@ Partial Public Class frmMain
                                 BW.Write(a)
                             Next
                         Case 3
-                            MsgBox("This will scale all catching abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will scale all catching abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 FS.Seek(startoffset + playerid * playlen + 135, SeekOrigin.Begin)
                                 e1 = BR.ReadByte
@@ -1192,7 +1192,7 @@ Partial Public Class frmMain
                 Case 27
                     Select Case cbochoice.SelectedIndex
                         Case 0
-                            MsgBox("This will set all speed abilites to " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will set all speed abilites to " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 ' The result does not change from one record to the next, since
                                 ' updvalue stays the same throughout the loop.
@@ -1251,7 +1251,7 @@ Partial Public Class frmMain
 
                             Next
                         Case 1
-                            MsgBox("This will reduce all speed abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will reduce all speed abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 FS.Seek(startoffset + playerid * playlen + 134, SeekOrigin.Begin)
                                 a = BR.ReadByte
@@ -1324,7 +1324,7 @@ Partial Public Class frmMain
 
                             Next
                         Case 2
-                            MsgBox("This will increase all speed abilites by " & updvalue.Value, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will increase all speed abilites by " & updvalue.Value, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 FS.Seek(startoffset + playerid * playlen + 134, SeekOrigin.Begin)
                                 a = BR.ReadByte
@@ -1388,7 +1388,7 @@ Partial Public Class frmMain
 
                             Next
                         Case 3
-                            MsgBox("This will scale all speed abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel)
+                            If MsgBox("This will scale all speed abilites by " & lblscaleabilities.Text, MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then Exit Sub
                             For playerid As Integer = 0 To 1100
                                 FS.Seek(startoffset + playerid * playlen + 134, SeekOrigin.Begin)
                                 a = BR.ReadByte

@@ -25,6 +25,7 @@ Partial Public Class frmMain
             .Size = New Size(140, 186)
         End With
 
+        RemoveHandler MyListBox.Click, AddressOf MyListBox_ClickEvent
         AddHandler MyListBox.Click, AddressOf MyListBox_ClickEvent
         For h = 0 To 1199 'Cricket Editor
             ' Player records are playlen bytes apart from startoffset. The ID (Int16) is at +0,
@@ -686,7 +687,7 @@ Partial Public Class frmMain
         aProcStartInfo.FileName = aProcessToStart
         ' The arguments are the quoted source file in the game folder and the quoted temp output
         ' folder.
-        aProcStartInfo.Arguments = " """ & strCricket07 & "\""" & lstbatfsh.Text & " """ & strpath & "\temp"""
+        aProcStartInfo.Arguments = " """ & strCricket07 & lstbatfsh.Text & """ """ & strpath & "\temp"""
         aProcStartInfo.WindowStyle = ProcessWindowStyle.Minimized
 
         ' Start process.

@@ -383,8 +383,8 @@ Partial Public Class frmMain
         With Me.OpenFileDialog1
             .Filter = "Face File|*.big"
             .FileName = message
-            Result = .ShowDialog
             .Title = message
+            Result = .ShowDialog
             GetFile = .FileName
             '*** Check and see if we got a file
             '*** We need to handle the no file possibility in any proj
@@ -421,7 +421,7 @@ Partial Public Class frmMain
         newsunhead = newhead + "z"
         newhead = Me.getMD5Hash(newhead)
         newsunhead = Me.getMD5Hash(newsunhead)
-        MessageBox.Show("Please Locate Face File", "Normal Face File", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
+        If MessageBox.Show("Please Locate Face File", "Normal Face File", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim facebrowse As String = Me.GetFile("Enter Face File")
 
         ' Both files are chosen before anything is copied, so cancelling either prompt leaves the

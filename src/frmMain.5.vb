@@ -43,10 +43,15 @@ Partial Public Class frmMain
 
             setfilterids()
             ' An absoluteindex of -1 means no record is chosen, so the record and its
-            ' filtered-list position are looked up by the typed player ID.
+            ' filtered-list position are looked up by the typed player ID. An ID that is not in
+            ' the roster is reported and nothing of the player is written.
             If absoluteindex = -1 Then
                 absoluteindex = cboplayerid.FindStringExact(txtPlayerID.Text)
                 tempr = cbofilterids.FindStringExact(txtPlayerID.Text)
+                If absoluteindex = -1 Then
+                    MessageBox.Show("Player ID " & txtPlayerID.Text & " is not in the roster", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
             Else : tempr = cboPlayer.SelectedIndex
             End If
 
@@ -66,7 +71,6 @@ Partial Public Class frmMain
 
             For tempform14 = 0 To 3
 
-                ' A failed lookup falls back to record 0 from here on.
                 If absoluteindex = -1 Then absoluteindex = 0
 
                 tempstartingadd = startoffset + absoluteindex * playlen
@@ -669,7 +673,9 @@ Partial Public Class frmMain
         End Try
 
         ' This runs after the Try/Catch, so the skill words, traits, name and list refresh below
-        ' are written even when the statistics or face part threw.
+        ' are written even when the statistics or face part threw. The statistics part leaves
+        ' tempstartingadd inside a block when it throws, so it is set back to the record's start.
+        tempstartingadd = startoffset + absoluteindex * playlen
         FS.Seek(tempstartingadd + 100, SeekOrigin.Begin)
 
         ' This has the same layout as +108, with lbllegside in bits 24-29 down to lblconc in bits

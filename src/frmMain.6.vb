@@ -161,7 +161,8 @@ Partial Public Class frmMain
 
         OpenToolStripButton.PerformClick()
 
-        getteamnames()
+        ' A cancelled roster dialog closes the form and opens no roster.
+        If Not IsNothing(FS) Then getteamnames()
     End Sub
 
 
@@ -271,12 +272,12 @@ Partial Public Class frmMain
         txtBowlMaidens.Text = PlayerStatistics(bStats).intBowlMaidens
         ' Matches straddle a byte boundary: byte +19 times 4 plus the high nibble of byte +18
         ' divided by 4; byte +19 = 5 with high nibble 8 gives 20 + 2 = 22.
-        PlayerStatistics(bStats).intBatMatches = ((b0 * 16) + f1) * 4 + (a0 / 4)
+        PlayerStatistics(bStats).intBatMatches = ((b0 * 16) + f1) * 4 + Int(a0 / 4)
         txtBatMatches.Text = PlayerStatistics(bStats).intBatMatches
 
         ' Five-wicket hauls are the low nibble of byte +18 times 4 plus the high nibble of byte
         ' +17 divided by 4.
-        PlayerStatistics(bStats).intBowl5wi = (A1 * 4) + (e / 4)
+        PlayerStatistics(bStats).intBowl5wi = (A1 * 4) + Int(e / 4)
 
         txtBowl5wi.Text = PlayerStatistics(bStats).intBowl5wi
 
@@ -323,9 +324,9 @@ Partial Public Class frmMain
 
                 f1 = f Mod 16
                 ' High score spans bytes +140 and +141: all of byte +141 times 4 plus the high
-                ' nibble of +140 divided by 4. c / 4 is floating point, and storing it in the
-                ' Integer rounds half to even, so a high nibble of 2 adds 0 and 6 adds 2.
-                intHS = (e * 64) + (e0 * 4) + (c / 4)
+                ' nibble of +140 divided by 4. Int floors the quotient, so a high nibble of 2
+                ' adds 0 and 6 adds 1.
+                intHS = (e * 64) + (e0 * 4) + Int(c / 4)
 
                 ' An odd low nibble in byte +142 marks not out; the stored value then counts down
                 ' from 1024, so 1020 shows as "4*".
@@ -448,7 +449,7 @@ Partial Public Class frmMain
                 d = BR.ReadByte
                 ' Best-bowling runs are byte +155 times 8 plus half the high nibble of +154; 3 and
                 ' 0x40 give 24 + 2 = 26.
-                PlayerStatistics(1).bBowlBBIRuns = (d * 8) + (Int(a / 16) / 2)
+                PlayerStatistics(1).bBowlBBIRuns = (d * 8) + Int(Int(a / 16) / 2)
                 txtBowlBBIRuns.Text = PlayerStatistics(1).bBowlBBIRuns
 
             Case 2
@@ -462,7 +463,7 @@ Partial Public Class frmMain
                 e0 = d Mod 16
                 ' e * 128 + e0 * 8 is byte +147 times 8, to which half the high nibble of +146 is
                 ' added; 12 and 0x40 give 96 + 2 = 98.
-                intHS = (e * 128) + (e0 * 8) + (c / 2)
+                intHS = (e * 128) + (e0 * 8) + Int(c / 2)
                 ' Above 1024 the score is not out, counted down from 2048. Exactly 1024 matches
                 ' neither test and leaves sBatHS unchanged.
                 If intHS > 1024 Then
@@ -482,7 +483,7 @@ Partial Public Class frmMain
                 e0 = a Mod 16
                 ' The low nibble of byte +158 times 64, plus byte +157 divided by 4 (high nibble
                 ' times 4, low nibble in quarters); 0x01 and 0x28 give 64 + 8 + 2 = 74.
-                PlayerStatistics(2).bBowlBBIRuns = (c0 * 64) + (e * 4) + (e0 / 4)
+                PlayerStatistics(2).bBowlBBIRuns = (c0 * 64) + (e * 4) + Int(e0 / 4)
                 txtBowlBBIRuns.Text = PlayerStatistics(2).bBowlBBIRuns
 
                 FS.Seek(Pos + 112, SeekOrigin.Begin)
@@ -529,7 +530,7 @@ Partial Public Class frmMain
 
                 ' The low nibble of byte +150 times 64 plus byte +149 divided by 4; an odd high
                 ' nibble in +150 marks not out, counted down from 1024.
-                intHS = (e0 * 64) + (c * 4) + (c0 / 4)
+                intHS = (e0 * 64) + (c * 4) + Int(c0 / 4)
                 If e Mod 2 = 1 Then
                     PlayerStatistics(3).sBatHS = 1024 - intHS & "*"
                 ElseIf e Mod 2 = 0 Then

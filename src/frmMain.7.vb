@@ -28,8 +28,8 @@ Partial Public Class frmMain
         If blnshowovers = True Then
             PlayerStatistics(i).shtBowlOvers = txtBowlOvers.Text
         ElseIf blnshowovers = False Then
-            ' Here the box holds balls, converted to overs. Example: 27 balls gives 27 / 6 = 4.5.
-            PlayerStatistics(i).shtBowlOvers = txtBowlOvers.Text / 6
+            ' Here the box holds balls, converted to whole overs. Example: 27 balls gives 4.
+            PlayerStatistics(i).shtBowlOvers = Int(txtBowlOvers.Text / 6)
         End If
         PlayerStatistics(i).shtBowlWickets = txtBowlWickets.Text
         PlayerStatistics(i).shtBowlRunsConceded = txtBowlRunsConceded.Text

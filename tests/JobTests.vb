@@ -113,6 +113,11 @@ Module JobTests
         Same(delivery, editor.chkbowldelivery3.Checked, "delivery")
         Same(100, editor.cbocommentary.SelectedIndex, "commentary name")
         Same("77", editor.txtBatInnings.Text, "Test innings")
+        Dim r() As Byte = Record(4)
+        CType(Hidden(editor, "txtBatMatches"), TextBox).Text = "2000"
+        Answer(Click("OK"))
+        editor.SaveToolStripButton.PerformClick()
+        Check(Record(4).Skip(100).SequenceEqual(r.Skip(100)), "a statistics error leaves skills, name and face in place")
     End Sub
 
     Public Sub Job07_StatisticsModesInBalls()
@@ -125,6 +130,12 @@ Module JobTests
         Same(BitConverter.ToInt16(r, 64) * 6, CType(Hidden(editor, "txtBowlOvers"), TextBox).Text, "FC bowling in balls")
         Same(Format(BitConverter.ToUInt16(r, 70) / (innings - notouts), "###0.00"), CType(Hidden(editor, "txtBatAverage"), TextBox).Text, "FC batting average")
         Same("Balls", CType(Hidden(editor, "lbloversballs"), Label).Text, "bowling label")
+        CType(Hidden(editor, "txtBowlOvers"), TextBox).Text = "35"
+        editor.SaveToolStripButton.PerformClick()
+        editor = Reopen()
+        editor.cboPlayer.SelectedIndex = 1
+        editor.cboStatisticsMode.SelectedIndex = 2
+        Same("30", CType(Hidden(editor, "txtBowlOvers"), TextBox).Text, "35 balls keep the 5 whole overs")
     End Sub
 
     Public Sub Job10_EditSquad()
@@ -202,6 +213,11 @@ Module JobTests
         For Each i As Integer In New Integer() {0, 17, 39, 600}
             Same(scaledown(50), (BitConverter.ToUInt32(Record(i), 100) \ 64) Mod 64, "attack of record " & i)
         Next
+        editor.cboattribute.SelectedIndex = 2
+        editor.updvalue.Value = 10
+        Answer(Click("Cancel"))
+        editor.SaveToolStripButton.PerformClick()
+        Same(scaledown(50), (BitConverter.ToUInt32(Record(0), 100) \ 64) Mod 64, "Cancel leaves the attack")
     End Sub
 
     Public Sub Job15_SettingsSavedOnOk()
@@ -232,6 +248,7 @@ Module JobTests
         editor.cboPlayer.SelectedIndex = 2
         Check(editor.picbat.ImageLocation.EndsWith("bat.png"), "bat shown")
         Same("PNG", PictureKind(ExeDir & "bat.png"), "bat picture")
+        Check(Not File.Exists(ExeDir & "bat.dds"), "fshconv converted the bat, FSHtoDDS was not needed")
     End Sub
 
     Public Sub Job18_UniqueFaceOnSave()

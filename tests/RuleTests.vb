@@ -34,6 +34,26 @@ Module RuleTests
         Next
     End Sub
 
+    Public Sub PackedStatisticsTakeOnlyTheTopBitsOfASharedNibble()
+        ' Each byte's other bits are set, which must not add to the field read from its top bits.
+        Using fs As New FileStream(Game & "sample.ros", FileMode.Open)
+            For Each b As Integer() In {({37, &H60}), ({38, &H60}), ({39, 0}), ({140, &H60}), ({141, 0}), ({142, 0}), ({154, &H30}), ({155, 0}), ({146, &H30}), ({147, 0}), ({157, 6}), ({158, 0}), ({149, 6}), ({150, 0})}
+                fs.Seek(&H2DF04 + 12 * 360 + b(0), SeekOrigin.Begin)
+                fs.WriteByte(CByte(b(1)))
+            Next
+        End Using
+        Dim editor As frmMain = Start()
+        editor.cboPlayer.SelectedIndex = 12
+        Dim shown = Function(box As String) CType(Hidden(editor, box), TextBox).Text
+        Same("1/1/1", shown("txtBatMatches") & "/" & shown("txtBowl5wi") & "/" & shown("txtBatHighScore"), "Test matches, five-wicket hauls, high score")
+        editor.cboStatisticsMode.SelectedIndex = 1
+        Same("1", shown("txtBowlBBIRuns"), "ODI best bowling runs")
+        editor.cboStatisticsMode.SelectedIndex = 2
+        Same("1/1", shown("txtBatHighScore") & "/" & shown("txtBowlBBIRuns"), "FC high score, best bowling runs")
+        editor.cboStatisticsMode.SelectedIndex = 3
+        Same("1", shown("txtBatHighScore"), "OD high score")
+    End Sub
+
     Public Sub NationalityFilterPicks()
         Dim editor As frmMain = Start()
         Dim flags As ComboIcon = CType(Hidden(editor, "MyComboBox"), ComboIcon)
