@@ -71,8 +71,6 @@ Partial Public Class frmMain
 
             For tempform14 = 0 To 3
 
-                If absoluteindex = -1 Then absoluteindex = 0
-
                 tempstartingadd = startoffset + absoluteindex * playlen
 
                 ' The four 20-byte statistics blocks start at +20: mode 0 at +20, 1 at +40, 2 at
@@ -154,7 +152,6 @@ Partial Public Class frmMain
                 txtBowlEconomy.Text = Format(PlayerStatistics(tempform14).dblBowlEconomy, "##0.00")
 
 
-                If absoluteindex = -1 Then absoluteindex = 0
                 tempstartingadd = startoffset + absoluteindex * playlen
 
                 ' Each mode also keeps its high score and best-bowling runs in packed fields from
