@@ -2,7 +2,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-#Region "Form Creation Mode and Unmode Methods"
+#Region "Headwear"
     Private WithEvents txtPlayerID As System.Windows.Forms.TextBox
 
     ''' <summary>

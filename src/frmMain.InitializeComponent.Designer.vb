@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.ComponentModel
-Imports PlayerEditor.PlayerClass
 
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form

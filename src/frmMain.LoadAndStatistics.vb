@@ -4,9 +4,6 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region "Vars"
-#End Region
-
 #Region "Routine"
     Private Sub frmMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         RemoveTemporaryFiles(True, True)

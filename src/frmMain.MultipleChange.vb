@@ -14,15 +14,14 @@ Partial Public Class frmMain
     Private Sub multiplechange()
         ' a to h hold single ability values after scaleup. The Double and Integer groups are
         ' scratch space for the base-64 splits and are reused across steps.
-        Dim a, b, c, d, e, f, g, h As Byte
-        Dim b1, b2, b3 As Double
+        Dim a, c, d, e, f, g, h As Byte
+        Dim b1 As Double
         Dim i1 As Integer
-        Dim c1, c2 As Double
+        Dim c1 As Double
         Dim i2 As Integer
-        Dim d1, d2, d3 As Double
+        Dim d1 As Double
         Dim i3 As Integer
-        Dim a1, a2, a3 As Long
-        Dim aa As Byte
+        Dim a1, a2 As Long
         Dim a4 As Long
         Dim a5 As UInt32
         Dim a6 As Long
@@ -30,7 +29,7 @@ Partial Public Class frmMain
         Dim ai As Integer
         Dim e1, e2, e3, e4 As Byte
         Dim f1, f2 As Short
-        Dim g1, g2 As Double
+        Dim g2 As Double
         Dim g3 As Integer
 
         ' Index 0 is the entry that does nothing. Any other index, including -1 when nothing is

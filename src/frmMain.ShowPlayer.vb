@@ -10,12 +10,12 @@ Partial Public Class frmMain
 
         Dim buffer As UInt32
         Dim first26 As Double
-        Dim remainder_Renamed As Integer
-        Dim first26_Renamed_Double As Double
+        Dim remainder As Integer
+        Dim quotient As Double
 
         Dim remainder5 As Integer
 
-        Dim buffer64_Long As Long
+        Dim buffer64 As Long
 
         Dim bowlinggroupings As Integer
 
@@ -56,9 +56,8 @@ Partial Public Class frmMain
         lstBat.SelectedIndex = Convert.ToInt32(updBat.Value)
 
         FS.Seek(num + 356, SeekOrigin.Begin)
-        ' The unsigned 16-bit value goes through a string to become a Decimal. It must fall inside
-        ' updFace's range or the assignment throws.
-        updFace.Value = CDec(BR.ReadUInt16.ToString)
+        ' The unsigned 16-bit value must fall inside updFace's range or the assignment throws.
+        updFace.Value = BR.ReadUInt16
 
 
         FS.Seek(num + 100, SeekOrigin.Begin)
@@ -68,147 +67,147 @@ Partial Public Class frmMain
         buffer = BR.ReadUInt32()
         ' Double stores every 32-bit value exactly, so Int(x / 64) matches an integer shift right
         ' by 6 with no rounding.
-        buffer64_Long = Convert.ToInt64(buffer)
-        ' first26 and first26_Renamed_Double take turns holding the running quotient. Each step
+        buffer64 = Convert.ToInt64(buffer)
+        ' first26 and quotient take turns holding the running quotient. Each step
         ' must divide the one the previous step wrote, so reordering or mixing up these lines
         ' shifts every later attribute by a group.
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        lblconc.Text = CStr(scaleup(remainder_Renamed))
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        lblconc.Text = CStr(scaleup(remainder))
         ' TrackBar.Value throws if the value is outside Minimum..Maximum, so every scaleup result
         ' assigned to a slider must fit that slider's range.
-        tkbConcentration.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        tkbConcentration.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblattack.Text = CStr(scaleup(remainder5))
         tkbAttack.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblDefence.Text = CStr(scaleup(remainder_Renamed))
-        tkbDefence.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblDefence.Text = CStr(scaleup(remainder))
+        tkbDefence.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblOffside.Text = CStr(scaleup(remainder5))
         tkbOffside.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lbllegside.Text = CStr(scaleup(remainder_Renamed))
-        tkbLegside.Value = scaleup(remainder_Renamed)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lbllegside.Text = CStr(scaleup(remainder))
+        tkbLegside.Value = scaleup(remainder)
 
 
         FS.Seek(num + 104, SeekOrigin.Begin)
         buffer = BR.ReadUInt32()
-        buffer64_Long = Convert.ToInt64(buffer)
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        lblstraight.Text = CStr(scaleup(remainder_Renamed))
-        tkbStraight.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        buffer64 = Convert.ToInt64(buffer)
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        lblstraight.Text = CStr(scaleup(remainder))
+        tkbStraight.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblfrontfoot.Text = CStr(scaleup(remainder5))
         tkbfrontfoot.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblbackfoot.Text = CStr(scaleup(remainder_Renamed))
-        tkbbackfoot.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblbackfoot.Text = CStr(scaleup(remainder))
+        tkbbackfoot.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         txtunknown1.Text = CStr(scaleup(remainder5))
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        txtunknown2.Text = CStr(scaleup(remainder_Renamed))
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        txtunknown2.Text = CStr(scaleup(remainder))
 
         FS.Seek(num + 108, SeekOrigin.Begin)
         buffer = BR.ReadUInt32()
-        buffer64_Long = Convert.ToInt64(buffer)
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        first26_Renamed_Double = Int(first26 / 64)
+        buffer64 = Convert.ToInt64(buffer)
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         ' Skill is the second 6-bit group of this word and resilience the fourth. The first, third
         ' and fifth groups are not shown.
         lblskill.Text = CStr(scaleup(remainder5))
         tkbskill.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblresilience.Text = CStr(scaleup(remainder5))
         tkbresilience.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
 
 
         FS.Seek(num + 116, SeekOrigin.Begin)
         buffer = BR.ReadUInt32()
-        buffer64_Long = Convert.ToInt64(buffer)
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        txtunknown5.Text = CStr(scaleup(remainder_Renamed))
-        first26_Renamed_Double = Int(first26 / 64)
+        buffer64 = Convert.ToInt64(buffer)
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        txtunknown5.Text = CStr(scaleup(remainder))
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lbldiscipline.Text = CStr(scaleup(remainder5))
         tkbdiscipline.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblaccuracy.Text = CStr(scaleup(remainder_Renamed))
-        tkbaccuracy.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblaccuracy.Text = CStr(scaleup(remainder))
+        tkbaccuracy.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblseam.Text = CStr(scaleup(remainder5))
         tkbseam.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblbouncer.Text = CStr(scaleup(remainder_Renamed))
-        tkbbouncer.Value = scaleup(remainder_Renamed)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblbouncer.Text = CStr(scaleup(remainder))
+        tkbbouncer.Value = scaleup(remainder)
 
         FS.Seek(num + 120, SeekOrigin.Begin)
         buffer = BR.ReadUInt32()
-        buffer64_Long = Convert.ToInt64(buffer)
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        lblslowerball.Text = CStr(scaleup(remainder_Renamed))
-        tkbslowerball.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        buffer64 = Convert.ToInt64(buffer)
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        lblslowerball.Text = CStr(scaleup(remainder))
+        tkbslowerball.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblspin.Text = CStr(scaleup(remainder5))
         tkbspin.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblarmball.Text = CStr(scaleup(remainder_Renamed))
-        tkbarmball.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblarmball.Text = CStr(scaleup(remainder))
+        tkbarmball.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblgoogly.Text = CStr(scaleup(remainder5))
         tkbgoogly.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblflipper.Text = CStr(scaleup(remainder_Renamed))
-        tkbflipper.Value = scaleup(remainder_Renamed)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblflipper.Text = CStr(scaleup(remainder))
+        tkbflipper.Value = scaleup(remainder)
 
         FS.Seek(num + 124, SeekOrigin.Begin)
         buffer = BR.ReadUInt32()
-        buffer64_Long = Convert.ToInt64(buffer)
-        first26 = Int(buffer64_Long / 64)
-        remainder_Renamed = CInt(buffer64_Long Mod 64)
-        lblinswing.Text = CStr(scaleup(remainder_Renamed))
-        tkbinswing.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        buffer64 = Convert.ToInt64(buffer)
+        first26 = Int(buffer64 / 64)
+        remainder = CInt(buffer64 Mod 64)
+        lblinswing.Text = CStr(scaleup(remainder))
+        tkbinswing.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lbloutswing.Text = CStr(scaleup(remainder5))
         tkboutswing.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblarmstrength.Text = CStr(scaleup(remainder_Renamed))
-        tkbarmstrength.Value = scaleup(remainder_Renamed)
-        first26_Renamed_Double = Int(first26 / 64)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblarmstrength.Text = CStr(scaleup(remainder))
+        tkbarmstrength.Value = scaleup(remainder)
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
         lblaccuracy1.Text = CStr(scaleup(remainder5))
         tkbaccuracy1.Value = scaleup(remainder5)
-        first26 = Int(first26_Renamed_Double / 64)
-        remainder_Renamed = CInt(first26_Renamed_Double Mod 64)
-        lblagility.Text = CStr(scaleup(remainder_Renamed))
-        tkbagility.Value = scaleup(remainder_Renamed)
+        first26 = Int(quotient / 64)
+        remainder = CInt(quotient Mod 64)
+        lblagility.Text = CStr(scaleup(remainder))
+        tkbagility.Value = scaleup(remainder)
 
 
         ' Bytes 128 and 129 must be parsed
@@ -217,30 +216,30 @@ Partial Public Class frmMain
         ' For example, bytes 133 and 1 give 389, and 389 Mod 64 = 5.
         bowlinggroupings = Convert.ToInt32(BR.ReadUInt16())
         first26 = Int(bowlinggroupings / 64) ' Get first 10 bits
-        remainder_Renamed = bowlinggroupings Mod 64 ' Gets last 6 bits
-        first26_Renamed_Double = Int(first26 / 64)
+        remainder = bowlinggroupings Mod 64 ' Gets last 6 bits
+        quotient = Int(first26 / 64)
         remainder5 = CInt(first26 Mod 64)
-        lblstamina.Text = CStr(scaleup(remainder_Renamed))
-        tkbstamina.Value = scaleup(remainder_Renamed)
+        lblstamina.Text = CStr(scaleup(remainder))
+        tkbstamina.Value = scaleup(remainder)
 
         FS.Seek(num + 134, SeekOrigin.Begin)
         Dim bowlspeedbytenotsplit As Byte
         Dim bowlspeedtwonybblesplit As Byte
         bowlspeedtwonybblesplit = BR.ReadByte()
         first26 = Int(bowlspeedtwonybblesplit / 16)
-        remainder_Renamed = bowlspeedtwonybblesplit Mod 16
+        remainder = bowlspeedtwonybblesplit Mod 16
         FS.Seek(num + 135, SeekOrigin.Begin)
         bowlspeedbytenotsplit = BR.ReadByte()
-        first26_Renamed_Double = Int(bowlspeedbytenotsplit / 16)
+        quotient = Int(bowlspeedbytenotsplit / 16)
         remainder5 = bowlspeedbytenotsplit Mod 16
 
         ' Speed is a 6-bit value spread over two bytes: bit 0 comes from bit 3 of byte 134 (low
         ' nibble >= 8), bits 1-4 from the high nibble of byte 134, and bit 5 from bit 0 of byte
         ' 135. For example, byte 134 = 169 (high nibble 10, low nibble 9) and byte 135 = 3 give
         ' 32*1 + 2*10 + 1 = 53.
-        If remainder_Renamed >= 8 Then
+        If remainder >= 8 Then
             absoeditswitch = CInt((32 * (remainder5 Mod 2)) + (2 * first26) + 1)
-        ElseIf remainder_Renamed < 8 Then
+        ElseIf remainder < 8 Then
             absoeditswitch = CInt((32 * (remainder5 Mod 2)) + (2 * first26))
         End If
         ' The label and slider must both get the same scaleup result so the shown text matches the
@@ -252,11 +251,11 @@ Partial Public Class frmMain
         FS.Seek(num + 135, SeekOrigin.Begin)
         bowlbyte = BR.ReadByte()
         first26 = Int(bowlbyte / 16)
-        remainder_Renamed = bowlbyte Mod 16
+        remainder = bowlbyte Mod 16
         ' This equals the byte shifted right by one, so catching uses bits 1-7 of byte 135 and
         ' leaves bit 0 to speed. The result is at most 8*15 + 7 = 127, so CByte cannot overflow.
         ' For example, 3 gives 8*0 + 1 = 1.
-        bowlbyte = CByte((8 * first26) + Int(remainder_Renamed / 2))
+        bowlbyte = CByte((8 * first26) + Int(remainder / 2))
         ' The scaled value is kept once so the label and slider cannot disagree.
         catchingscaled = scaleup(bowlbyte)
         lblcatching.Text = CStr(catchingscaled)

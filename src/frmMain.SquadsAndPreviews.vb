@@ -109,7 +109,7 @@ Partial Public Class frmMain
             getnames = ""
             MessageBox.Show("Imported player with ID: " & shtID & " is not in this roster." & vbCrLf & "Please remove him from the team before playing", "error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
-            intindex = cboplayerid.FindStringExact(Convert.ToString(shtID).ToString)
+            intindex = cboplayerid.FindStringExact(Convert.ToString(shtID))
             getnames = lstmasterlist.Items.Item(intindex).ToString
         End If
     End Function
@@ -123,7 +123,7 @@ Partial Public Class frmMain
         If cboplayerid.FindStringExact(shtID) = -1 Then
             getnames1 = ""
         Else
-            intindex = cboplayerid.FindStringExact(Convert.ToString(shtID).ToString)
+            intindex = cboplayerid.FindStringExact(Convert.ToString(shtID))
             getnames1 = lstmasterlist.Items.Item(intindex).ToString
         End If
     End Function
@@ -709,8 +709,7 @@ Partial Public Class frmMain
         'file already exists
         If IO.File.Exists(strpath & "\temp\0000.bmp") Then
             filein = strpath & "\temp\0000.bmp"
-            ' Format 0 is the FreeImage BMP format.
-            binfo = FreeImage_Load(0, filein, 0)
+            binfo = FreeImage_Load(FREE_IMAGE_FORMAT.FIF_BMP, filein, 0)
             fileout = strpath & "\bat.png"
             blnresult = FreeImage_Save(FREE_IMAGE_FORMAT.FIF_PNG, binfo, fileout, 0)
             strPNG = strpath & "\bat.png"

@@ -2,9 +2,7 @@ Imports System.Resources
 Imports Microsoft.VisualBasic.Devices
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
 
-#End Region 
     Private Sub AssignStats(ByVal bStats As Byte)
         ' bStats is a Byte, so only entries 0 to 255 can be written.
         Dim i As Integer = bStats
