@@ -462,7 +462,7 @@ Partial Public Class frmMain
 #End Region
 
 
-#Region "nationalittiy section"
+#Region "nationality section"
 
     ''' <summary>
     ''' Nationalities are single-bit values, and the image index does not follow bit order: 2048
