@@ -1279,7 +1279,7 @@ Partial Class frmMain
         Me.lstbatfsh.FormattingEnabled = True
         Me.lstbatfsh.Location = New System.Drawing.Point(75, 285)
         Me.lstbatfsh.Name = "lstbatfsh"
-        Me.lstbatfsh.Size = New System.Drawing.Size(223, 17)
+        Me.lstbatfsh.Size = New System.Drawing.Size(223, 30)
         Me.lstbatfsh.TabIndex = 26
         '
         'Label63

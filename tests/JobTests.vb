@@ -249,6 +249,11 @@ Module JobTests
         Check(editor.picbat.ImageLocation.EndsWith("bat.png"), "bat shown")
         Same("PNG", PictureKind(ExeDir & "bat.png"), "bat picture")
         Check(Not File.Exists(ExeDir & "bat.dds"), "fshconv converted the bat, FSHtoDDS was not needed")
+        ShowTab(editor.TabPage11)
+        CType(Hidden(editor, "_lstBat"), ListBox).SelectedIndex = 2
+        ShowTab(editor.TabPage7)
+        editor.cboPlayer.SelectedIndex = 3
+        Same("Dunn A 3", editor.txtplayernametoedit.Text.TrimEnd(ControlChars.NullChar) & " " & editor.lstbatfsh.SelectedIndex, "the last bat after a pick in the bat list")
     End Sub
 
     Public Sub Job18_UniqueFaceOnSave()
